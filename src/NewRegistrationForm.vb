@@ -1,7 +1,5 @@
 Imports MySql.Data.MySqlClient
 Public Class NewRegistrationForm
-    Private koneksi As MySqlConnection
-    Private komen As MySqlCommand
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
 
     End Sub

@@ -89,7 +89,7 @@ Public Class frmdatapelanggan
     'insert data baru ke database
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' The form opens modelessly and this list does not reload when it closes.
-        frmdftrbaru.Show()
+        NewRegistrationForm.Show()
     End Sub
     'refresh data lama
     Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button4.Click
@@ -118,10 +118,9 @@ Public Class frmdatapelanggan
             ContextMenuStrip1.Show(gridpelanggan, e.Location)
             'show the ContextMenuStrip at the absolute position
             ContextMenuStrip1.Show(System.Windows.Forms.Cursor.Position)
-            ' getcode takes the value of whichever cell was clicked, so it holds the plate number
-            ' only when the click lands in column 0. ContextMenuStrip.Show returns immediately, so
-            ' this runs before the user picks Edit or Delete.
-            getcode = gridpelanggan.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+            ' getcode takes the plate in column 0, whichever cell was clicked. ContextMenuStrip.Show
+            ' returns immediately, so this runs before the user picks Edit or Delete.
+            getcode = gridpelanggan.Rows(e.RowIndex).Cells(0).Value
         End If
 
     End Sub
@@ -130,6 +129,54 @@ Public Class frmdatapelanggan
         Call delete()
         ' The grid is reloaded so the deleted row disappears.
         Call load_table()
+    End Sub
+
+    'tampilkan data pelanggan getcode di form edit
+    Private Sub tampil_edit()
+        Dim ketemu As Boolean = False
+        connection()
+        Try
+            komen = New MySqlCommand("select * from dalbevan.pelanggan where noplat = @noplat", koneksi)
+            komen.Parameters.AddWithValue("@noplat", getcode)
+            pembaca = komen.ExecuteReader
+            If pembaca.Read Then
+                ketemu = True
+                frmeditpelanggan.noplat.Text = pembaca("noplat")
+                frmeditpelanggan.IdNumberBox.Text = pembaca("noktp")
+                frmeditpelanggan.NameBox.Text = pembaca("nama")
+                frmeditpelanggan.BrandBox.Text = pembaca("merk")
+                frmeditpelanggan.lastserv.Value = pembaca("lastserv")
+            End If
+            koneksi.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            koneksi.Dispose()
+        End Try
+        If ketemu Then
+            frmeditpelanggan.ShowDialog()
+            Call load_table()
+        End If
+    End Sub
+
+    'hapus pelanggan getcode
+    Private Sub delete()
+        Dim pesan As DialogResult
+        pesan = MessageBox.Show("Yakin ingin menghapus data dengan nomer plat : " & getcode, "Informasi", MessageBoxButtons.YesNo)
+        If pesan = DialogResult.Yes Then
+            connection()
+            Try
+                komen = New MySqlCommand("delete from dalbevan.pelanggan where noplat = @noplat", koneksi)
+                komen.Parameters.AddWithValue("@noplat", getcode)
+                pembaca = komen.ExecuteReader
+                MessageBox.Show("Data berhasil di delete")
+                koneksi.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            Finally
+                koneksi.Dispose()
+            End Try
+        End If
     End Sub
 
     Private Sub gridpelanggan_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles gridpelanggan.CellContentDoubleClick

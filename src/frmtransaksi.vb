@@ -73,7 +73,7 @@ WHERE t.noplat = p.noplat"
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        frmdftrbaru.Show()
+        NewRegistrationForm.Show()
     End Sub
 
     Private Sub frmtransaksi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
