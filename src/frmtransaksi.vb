@@ -176,7 +176,7 @@ WHERE t.noplat = p.noplat"
 
     End Sub
 
-    Private Sub noplat_TextChanged(sender As Object, e As EventArgs)
+    Private Sub noplat_TextChanged(sender As Object, e As EventArgs) Handles cbnoplat.TextUpdate
         Cari_data()
     End Sub
 
@@ -203,10 +203,9 @@ WHERE t.noplat = p.noplat"
 
     End Sub
 
-    Private Sub biayatam_TextChanged(sender As Object, e As EventArgs) Handles biayatam.TextChanged
+    Private Sub biayatam_TextChanged(sender As Object, e As EventArgs) Handles biayatam.TextChanged, hrgservis.TextChanged
         ' Val reads only the leading digits of each box and treats an empty box as 0, so "25000"
-        ' plus "5000" gives "30000". This runs only when the extra cost changes, so picking
-        ' another service alone leaves tothrg as it was.
+        ' plus "5000" gives "30000". This runs when the extra cost or the service price changes.
         tothrg.Text = Val(hrgservis.Text) + Val(biayatam.Text)
     End Sub
 

@@ -66,6 +66,11 @@ Friend Class Layar
         Next
     End Sub
 
+    ' Rows of a grid, without the empty row for a new entry.
+    Public Shared Function JumlahBaris(grid As DataGridView) As Integer
+        Return grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
+    End Function
+
     ' Runs one statement on dalbevan through the program's own connection() and returns the first value.
     Public Shared Function Sql(query As String) As Object
         connection()

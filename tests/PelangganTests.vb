@@ -18,10 +18,6 @@ Public Class PelangganTests
             {New DataGridViewCellMouseEventArgs(kolom, baris, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))})
     End Sub
 
-    Private Shared Function JumlahBaris(grid As DataGridView) As Integer
-        Return grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
-    End Function
-
     <Fact>
     Public Sub DaftarBaru_MenyimpanPelangganDanMenolakKotakKosong()
         Jalankan(Sub()
