@@ -66,6 +66,11 @@ Friend Class Layar
         Next
     End Sub
 
+    ' Calls a protected On... method of a control, as the user's input raises it.
+    Public Shared Sub Picu(kontrol As Control, jenis As Type, nama As String, args As EventArgs)
+        jenis.GetMethod(nama, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kontrol, {args})
+    End Sub
+
     ' Rows of a grid, without the empty row for a new entry.
     Public Shared Function JumlahBaris(grid As DataGridView) As Integer
         Return grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)

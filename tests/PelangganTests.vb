@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports WindowsApplication3
 Imports WindowsApplication3.Tests.Layar
 
@@ -14,8 +13,8 @@ Public Class PelangganTests
 
     ' A right-click on the grid's cell, as the mouse gives it to gridpelanggan_CellMouseUp.
     Private Shared Sub KlikKanan(f As frmdatapelanggan, baris As Integer, kolom As Integer)
-        GetType(DataGridView).GetMethod("OnCellMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.gridpelanggan,
-            {New DataGridViewCellMouseEventArgs(kolom, baris, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))})
+        Picu(f.gridpelanggan, GetType(DataGridView), "OnCellMouseUp",
+             New DataGridViewCellMouseEventArgs(kolom, baris, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0)))
     End Sub
 
     <Fact>

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports WindowsApplication3
 Imports WindowsApplication3.Tests.Layar
 
@@ -13,11 +12,6 @@ Public Class TransaksiTests
     Private Shared Function Transaksi(notrans As Integer) As Object
         Return Sql("select concat_ws('|',noplat,service,tanggal,keluhan,biayatbh,tothrg,status) from transaksi where notrans=" & notrans)
     End Function
-
-    ' Calls a protected On... method of a control, as the user's input raises it.
-    Private Shared Sub Picu(kontrol As Control, jenis As Type, nama As String, args As EventArgs)
-        jenis.GetMethod(nama, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kontrol, {args})
-    End Sub
 
     Private Shared Sub KlikGanda(f As frmtransaksi, baris As Integer)
         f.gridtrans.CurrentCell = f.gridtrans.Rows(baris).Cells(1)
@@ -70,7 +64,7 @@ Public Class TransaksiTests
                      f.Button2.PerformClick()
                  End Sub)
         Assert.Equal({"Data Berhasil disimpan", "Data Berhasil disimpan", "Nomer Plat tidak boleh kosong", "Nomer Plat tidak boleh kosong"}, Pesan)
-        Assert.Equal("D 2 BB|Tune up motor matic|2026-12-15|rem blong|7000|37000|BS", Sql("select concat_ws('|',noplat,service,tanggal,keluhan,biayatbh,tothrg,status) from transaksi where notrans > 2"))
+        Assert.Equal("D 2 BB|Tune up motor matic|2026-12-15|rem blong|7000|37000|BS", Transaksi(Sql("select max(notrans) from transaksi")))
         Assert.Equal(3L, Sql("select count(*) from transaksi"))
         Assert.Equal("2026-12-15", Sql("select date_format(lastserv,'%Y-%m-%d') from pelanggan where noplat='D 2 BB'"))
     End Sub
