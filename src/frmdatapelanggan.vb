@@ -74,7 +74,7 @@ Public Class frmdatapelanggan
             gridpelanggan.Columns(4).Width = 70
             gridpelanggan.Columns(4).HeaderText = "Last Service"
         Catch ex As Exception
-            MsgBox("Proses Pencarian Data Gagal, Silakan Cek Server", MsgBoxStyle.Information, "Cek Server")
+            MsgBox("Proses Pencarian Data Gagal, Silakan Cek Server" & vbCrLf & ex.Message, MsgBoxStyle.Information, "Cek Server")
         End Try
     End Sub
     'buat kalo search data

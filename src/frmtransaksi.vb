@@ -36,7 +36,7 @@ Public Class frmtransaksi
             gridtrans.Columns(7).Width = 20
             gridtrans.Columns(7).HeaderText = "Status"
         Catch ex As Exception
-            MsgBox("Proses Pencarian Data Gagal, Silakan Cek Server", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Cek Server")
+            MsgBox("Proses Pencarian Data Gagal, Silakan Cek Server" & vbCrLf & ex.Message, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Cek Server")
         End Try
     End Sub
     Private Sub load_table()
@@ -141,11 +141,14 @@ WHERE t.noplat = p.noplat"
                 komen.Parameters.AddWithValue("@tothrg", tothrg.Text)
                 pembaca = komen.ExecuteReader
                 MessageBox.Show("Data Berhasil disimpan")
+                koneksi.Close()
                 load_table()
             End If
             koneksi.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            ' A failed insert ends here, so lastserv is not updated and no success is shown.
+            Return
         Finally
             koneksi.Dispose()
         End Try
@@ -162,6 +165,7 @@ WHERE t.noplat = p.noplat"
                 komen.Parameters.AddWithValue("@noplat", cbnoplat.Text)
                 pembaca = komen.ExecuteReader
                 MessageBox.Show("Data Berhasil disimpan")
+                koneksi.Close()
                 load_table()
             End If
             koneksi.Close()
@@ -245,7 +249,7 @@ WHERE t.noplat = p.noplat"
                 MessageBox.Show("Nomer Plat tidak boleh kosong")
             Else
                 ' The row is chosen by the hidden notrans. With no row double-clicked first,
-                ' notrans is empty.
+                ' notrans is empty, no row is updated and the failure is shown.
                 query = "update dalbevan.transaksi set noplat=@noplat, service=@service, tanggal=@tanggal, keluhan=@keluhan, biayatbh=@biayatbh, tothrg=@tothrg where notrans = @notrans"
                 komen = New MySqlCommand(query, koneksi)
                 komen.Parameters.AddWithValue("@noplat", cbnoplat.Text)
@@ -256,7 +260,12 @@ WHERE t.noplat = p.noplat"
                 komen.Parameters.AddWithValue("@tothrg", tothrg.Text)
                 komen.Parameters.AddWithValue("@notrans", notrans.Text)
                 pembaca = komen.ExecuteReader
-                MessageBox.Show("Data Berhasil diupdate")
+                If pembaca.RecordsAffected > 0 Then
+                    MessageBox.Show("Data Berhasil diupdate")
+                Else
+                    MessageBox.Show("Data gagal diupdate")
+                End If
+                koneksi.Close()
                 load_table()
             End If
             koneksi.Close()
@@ -282,12 +291,17 @@ WHERE t.noplat = p.noplat"
                         Dim query As String
 
                         ' The row removed is the one whose notrans was last filled by a
-                        ' double-click. The prompt shows only the plate.
-                        query = "Delete from transaksi where notrans = @notrans"
+                        ' double-click, and only while its plate is the one the prompt showed.
+                        query = "Delete from transaksi where notrans = @notrans and noplat = @noplat"
                         komen = New MySqlCommand(query, koneksi)
                         komen.Parameters.AddWithValue("@notrans", notrans.Text)
+                        komen.Parameters.AddWithValue("@noplat", cbnoplat.Text)
                         pembaca = komen.ExecuteReader
-                        MessageBox.Show("Data berhasil di delete")
+                        If pembaca.RecordsAffected > 0 Then
+                            MessageBox.Show("Data berhasil di delete")
+                        Else
+                            MessageBox.Show("Data gagal di delete")
+                        End If
                         koneksi.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)

@@ -59,14 +59,18 @@ Public Class TransaksiTests
                      f.biayatam.Text = "7000"
                      f.Button2.PerformClick()
                      Assert.Equal(3, JumlahBaris(f.gridtrans))
+                     f.cbnoplat.SelectedItem = "B 1 AA"
+                     f.biayatam.Text = "5000 ganti busi dan oli"
+                     f.Button2.PerformClick()
                      f.cbnoplat.SelectedIndex = -1
                      f.cbnoplat.Text = ""
                      f.Button2.PerformClick()
                  End Sub)
-        Assert.Equal({"Data Berhasil disimpan", "Data Berhasil disimpan", "Nomer Plat tidak boleh kosong", "Nomer Plat tidak boleh kosong"}, Pesan)
+        Assert.Equal({"Data Berhasil disimpan", "Data Berhasil disimpan", "Data too long for column 'biayatbh' at row 1", "Nomer Plat tidak boleh kosong", "Nomer Plat tidak boleh kosong"}, Pesan)
         Assert.Equal("D 2 BB|Tune up motor matic|2026-12-15|rem blong|7000|37000|BS", Transaksi(Sql("select max(notrans) from transaksi")))
         Assert.Equal(3L, Sql("select count(*) from transaksi"))
         Assert.Equal("2026-12-15", Sql("select date_format(lastserv,'%Y-%m-%d') from pelanggan where noplat='D 2 BB'"))
+        Assert.Equal("2020-01-02", Sql("select date_format(lastserv,'%Y-%m-%d') from pelanggan where noplat='B 1 AA'"))
     End Sub
 
     <Fact>
@@ -96,9 +100,14 @@ Public Class TransaksiTests
                      f.delete.PerformClick()
                      Assert.Equal(2L, Sql("select count(*) from transaksi"))
                      Jawab = DialogResult.Yes
+                     f.cbnoplat.SelectedItem = "B 1 AA"
+                     f.delete.PerformClick()
+                     Assert.Equal(2L, Sql("select count(*) from transaksi"))
+                     f.cbnoplat.SelectedItem = "D 2 BB"
                      f.delete.PerformClick()
                  End Sub)
-        Assert.Equal({"Yakin ingin menghapus data dengan nomer plat : D 2 BB", "Yakin ingin menghapus data dengan nomer plat : D 2 BB", "Data berhasil di delete"}, Pesan)
+        Assert.Equal({"Yakin ingin menghapus data dengan nomer plat : D 2 BB", "Yakin ingin menghapus data dengan nomer plat : B 1 AA", "Data gagal di delete",
+                      "Yakin ingin menghapus data dengan nomer plat : D 2 BB", "Data berhasil di delete"}, Pesan)
         Assert.Null(Transaksi(2))
         Assert.NotNull(Transaksi(1))
     End Sub
