@@ -3,7 +3,7 @@ Module Module1
     Public komen As MySqlCommand
     Public pembaca As MySqlDataReader
     ' Level of the logged-in account: 1 the owner, 2 the staff who may only insert and list.
-    Public lol As Integer
+    Public level As Integer
     ' Plate of the customer right-clicked in frmdatapelanggan, for its Edit and Delete.
     Public getcode As String
 

@@ -37,7 +37,7 @@ Public Class frmdatapelanggan
 
     Private Sub frmdatapelanggan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call load_table()
-        If (lol = 2) Then
+        If (level = 2) Then
             ContextMenuStrip1.Enabled = False
         End If
     End Sub

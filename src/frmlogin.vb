@@ -1,6 +1,6 @@
 Public Class frmlogin
     ''' <summary>
-    ''' Looks the pair up in dalbevan.login; found, lol takes the account's level and Form Owner opens.
+    ''' Looks the pair up in dalbevan.login; found, level takes the account's level and Form Owner opens.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Call connection()
@@ -13,7 +13,7 @@ Public Class frmlogin
                 komen.Parameters.AddWithValue("@password", password.Text)
                 pembaca = komen.ExecuteReader
                 If pembaca.Read Then
-                    lol = pembaca.GetInt32("level")
+                    level = pembaca.GetInt32("level")
                     frmowner.Show()
                     Me.Hide()
                 Else

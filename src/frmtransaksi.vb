@@ -112,8 +112,8 @@ WHERE t.noplat = p.noplat"
         ' price.
         cbservice.SelectedIndex = 0
 
-        ' When lol is 2, this form allows only inserting and listing.
-        If lol = 2 Then
+        ' When level is 2, this form allows only inserting and listing.
+        If level = 2 Then
             edit.Visible = False
             delete.Visible = False
         End If

@@ -4,7 +4,7 @@ Imports WindowsApplication3.Tests.Layar
 Public Class LoginTests
     Public Sub New()
         Sql("delete from login; insert into login values ('staff','rahasia',2)")
-        lol = 0
+        level = 0
     End Sub
 
     <Fact>
@@ -15,7 +15,7 @@ Public Class LoginTests
                      f.username.Text = "staff"
                      f.password.Text = "rahasia"
                      f.Button1.PerformClick()
-                     Assert.Equal(2, lol)
+                     Assert.Equal(2, level)
                      Assert.True(Forms.frmowner.Visible)
                      Assert.False(f.Visible)
                  End Sub)
@@ -35,6 +35,6 @@ Public Class LoginTests
                      Assert.False(Forms.frmowner.Visible)
                  End Sub)
         Assert.Equal({"Username atau password salah", "Data ada yang kosong"}, Pesan)
-        Assert.Equal(0, lol)
+        Assert.Equal(0, level)
     End Sub
 End Class

@@ -4,7 +4,7 @@ Imports WindowsApplication3.Tests.Layar
 Public Class PelangganTests
     Public Sub New()
         Sql("delete from transaksi; delete from pelanggan; insert into pelanggan values ('B 1 AA','111','Budi','Honda','2020-01-02'),('D 2 BB','222','Ani','Yamaha','2021-03-04')")
-        lol = 1
+        level = 1
     End Sub
 
     Private Shared Function Pelanggan(noplat As String) As Object

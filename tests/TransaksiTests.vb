@@ -6,7 +6,7 @@ Public Class TransaksiTests
         Sql("delete from transaksi; delete from pelanggan; insert into pelanggan values ('B 1 AA','111','Budi','Honda','2020-01-02'),('D 2 BB','222','Ani','Yamaha','2021-03-04');" &
             "insert into transaksi (notrans,noplat,service,tanggal,keluhan,biayatbh,tothrg,status) values " &
             "(1,'B 1 AA','Turun mesin','2026-12-01','bocor oli','5000','135000','BS'),(2,'D 2 BB','Tune up motor matic','2026-11-01','','','30000','SL')")
-        lol = 1
+        level = 1
     End Sub
 
     Private Shared Function Transaksi(notrans As Integer) As Object
@@ -114,7 +114,7 @@ Public Class TransaksiTests
 
     <Fact>
     Public Sub Staf_TidakMelihatEditDanDelete()
-        lol = 2
+        level = 2
         Jalankan(Sub()
                      Dim f = Forms.frmtransaksi
                      f.Show()
