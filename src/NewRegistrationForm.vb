@@ -7,7 +7,7 @@ Public Class NewRegistrationForm
     ''' <summary>
     ''' Shows the date as year-month-day, for example 2017-06-02.
     ''' </summary>
-    Private Sub frmdftrbaru_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub NewRegistrationForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         lastserv.Format = DateTimePickerFormat.Custom
         lastserv.CustomFormat = "yyyy-MM-dd"
     End Sub

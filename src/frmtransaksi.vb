@@ -176,11 +176,11 @@ WHERE t.noplat = p.noplat"
         End Try
     End Sub
 
-    Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles tanggalan.ValueChanged
+    Private Sub tanggalan_ValueChanged(sender As Object, e As EventArgs) Handles tanggalan.ValueChanged
 
     End Sub
 
-    Private Sub noplat_TextChanged(sender As Object, e As EventArgs) Handles cbnoplat.TextUpdate
+    Private Sub cbnoplat_TextUpdate(sender As Object, e As EventArgs) Handles cbnoplat.TextUpdate
         Cari_data()
     End Sub
 
