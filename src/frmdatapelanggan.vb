@@ -46,10 +46,8 @@ Public Class frmdatapelanggan
     End Sub
     'buat ngecari data
     Public Sub Cari_data()
-        Dim adapt As New MySqlDataAdapter
-        Dim bs As New BindingSource
         'deklarasi data adapter
-        Dim adapter As New MySqlDataAdapter()
+        Dim adapter As MySqlDataAdapter
         Dim tabel As New DataSet()
         connection()
         Try
@@ -57,7 +55,6 @@ Public Class frmdatapelanggan
             ' The search text is sent as a parameter wrapped in % wildcards, so an empty box
             ' matches every row.
             adapter.SelectCommand.Parameters.AddWithValue("@noplat", "%" & TextBox1.Text & "%")
-            tabel = New DataSet
             adapter.Fill(tabel, "pelanggan")
             gridpelanggan.DataSource = tabel.Tables("pelanggan")
             ' These indexes assume "select *" returns noplat, noktp, nama, merk and lastserv in

@@ -1,20 +1,16 @@
 Imports MySql.Data.MySqlClient
 Public Class frmtransaksi
     Sub Cari_data()
-        Dim da As New MySqlDataAdapter
-        Dim crud As New BindingSource
         Dim ds As New DataSet
-        Dim komen As New MySqlDataAdapter
-        Dim pembaca As MySqlDataReader
+        Dim adapter As MySqlDataAdapter
 
         connection()
         Try
-            komen = New MySqlDataAdapter("select * from transaksi where noplat like @noplat", koneksi)
+            adapter = New MySqlDataAdapter("select * from transaksi where noplat like @noplat", koneksi)
             ' The wildcards on both sides match any plate containing the typed text.
-            komen.SelectCommand.Parameters.AddWithValue("@noplat", "%" & cbnoplat.Text & "%")
-            ds = New DataSet
+            adapter.SelectCommand.Parameters.AddWithValue("@noplat", "%" & cbnoplat.Text & "%")
 
-            komen.Fill(ds, "transaksi")
+            adapter.Fill(ds, "transaksi")
             gridtrans.DataSource = ds.Tables("transaksi")
 
             ' Columns 0 to 7 assume transaksi has at least eight columns in this order. Otherwise
@@ -42,7 +38,6 @@ Public Class frmtransaksi
     Private Sub load_table()
         Dim da As New MySqlDataAdapter
         Dim ds As New DataTable
-        Dim sdr As MySqlDataReader
         Dim bs As New BindingSource
         Dim query As String
         connection()
